@@ -1,0 +1,71 @@
+Imports System.Reflection
+Imports System.Threading
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+' Runs a test's steps as the program runs them: on a UI thread of their own, with each message box
+' answered and its text kept.
+Module UI
+    Public ReadOnly Folder As String = AppDomain.CurrentDomain.BaseDirectory
+    Public ReadOnly KBData As String = Path.Combine(Folder, "KBData")
+    Public ReadOnly SettingsIni As String = Path.Combine(KBData, "settings.ini")
+    Public ReadOnly ExceptionFile As String = Path.Combine(KBData, "exception.txt")
+    ' The texts of the message boxes shown during the last Run, in order.
+    Public Messages As New List(Of String)
+
+    ' Runs steps, answering the message boxes with answers in turn, then with OK.
+    Public Sub Run(steps As Action, ParamArray answers() As MsgBoxResult)
+        Dim failure As Exception = Nothing
+        Messages.Clear()
+        Dim ui As New Thread(
+            Sub()
+                Dim pending As New Queue(Of MsgBoxResult)(answers)
+                Dim answerer As New System.Windows.Forms.Timer With {.Interval = 100}
+                AddHandler answerer.Tick,
+                    Sub()
+                        For Each box In Application.OpenForms.Cast(Of Form).Where(Function(f) f.GetType.Name = "MessageBoxForm" AndAlso f.Visible).ToList()
+                            Messages.Add(box.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box))
+                            box.DialogResult = If(pending.Count > 0, pending.Dequeue(), MsgBoxResult.Ok)
+                        Next
+                    End Sub
+                answerer.Start()
+                Try
+                    steps()
+                Catch ex As Exception
+                    failure = ex
+                End Try
+                answerer.Dispose()
+                For Each f In Application.OpenForms.Cast(Of Form).ToList()
+                    f.Dispose()
+                Next
+            End Sub)
+        ui.SetApartmentState(ApartmentState.STA)
+        ui.Start()
+        ui.Join()
+        If failure IsNot Nothing Then Throw New Exception(failure.ToString())
+    End Sub
+
+    ' Raises an event of control as a user's action does, e.g. Raise(button, "OnClick").
+    Public Sub Raise(control As Object, method As String, Optional args As EventArgs = Nothing)
+        control.GetType.GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {If(args, EventArgs.Empty).GetType}, Nothing).Invoke(control, {If(args, EventArgs.Empty)})
+    End Sub
+
+    ' A fresh KBData holding settings.ini with the given lines, or none when no line is given.
+    Public Sub Settings(ParamArray lines() As String)
+        If Directory.Exists(KBData) Then Directory.Delete(KBData, True)
+        If lines.Length = 0 Then Return
+        Directory.CreateDirectory(KBData)
+        File.WriteAllText(SettingsIni, "[Settings]" & vbCrLf & String.Join(vbCrLf, lines) & vbCrLf)
+    End Sub
+
+    ' The settings of a start that opens no dialog, shows no tip and looks for nothing online.
+    Public ReadOnly Quiet As String() = {"check_update=False", "CheckNotice=False", "LastRunVersion=4.11"}
+
+    ' Starts the program's main window as My.Application does.
+    Public Function StartMain() As Global.KBoost.Form_Main
+        Dim main = Global.KBoost.My.Forms.Form_Main
+        main.Show()
+        Application.DoEvents()
+        Return main
+    End Function
+End Module
