@@ -188,7 +188,7 @@ Public Class Form_Main
         For Each t In exceptionProcessList
             allowedProcessList.Add(t)
         Next
-        processlist = System.Diagnostics.Process.GetProcesses()
+        processlist = Module1.GetProcesses()
         For Each t In processlist
             ' Exact, case-sensitive match on the process name, which has no ".exe".
             If allowedProcessList.IndexOf(t.ProcessName) >= 0 Then Continue For
@@ -219,7 +219,7 @@ Public Class Form_Main
             Dim nowText As String = nowTime.ToString("yyyy-MM-dd-HH-mm-ss")
             Dim renewprocesslist As New List(Of String)
             Dim killedprocesslist As New List(Of String)
-            processlist = System.Diagnostics.Process.GetProcesses()
+            processlist = Module1.GetProcesses()
             For Each p In processlist
                 renewprocesslist.Add(p.ProcessName)
             Next

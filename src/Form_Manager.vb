@@ -78,7 +78,7 @@ Public Class Form_Manager
             except.Add(word)
         Next
 
-        For Each p As Process In Process.GetProcesses()
+        For Each p As Process In Module1.GetProcesses()
             ' The match is exact and case-sensitive against ProcessName, which has no ".exe".
             If except.IndexOf(p.ProcessName) < 0 Then
                 Dim FileDesc As String 'File Description

@@ -26,11 +26,26 @@ Module Module1
 
             For ix = 0 To i.Length - 1
                 i(ix).Kill()
+                ' Kill only starts the end; waiting for it lets the processes and free memory read next see it gone.
+                Threading.SpinWait.SpinUntil(Function() i(ix).HasExited, 1000)
             Next
         Catch ex As Exception
 
         End Try
     End Sub
+
+    ' The running processes. Mono reads a process's name only when it is asked for, and refuses it
+    ' once the process has ended (a zombie, or one ended since the listing), so those are left out.
+    Public Function GetProcesses() As Process()
+        Dim running As New List(Of Process)
+        For Each p In Process.GetProcesses()
+            Try
+                If p.ProcessName IsNot Nothing Then running.Add(p)
+            Catch ex As InvalidOperationException
+            End Try
+        Next
+        Return running.ToArray()
+    End Function
 
     Public Sub loadOption()
         Dim SettingsINI = Application.StartupPath & "\KBData\settings.ini"

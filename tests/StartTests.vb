@@ -2,7 +2,9 @@ Public Class StartTests
     <Fact>
     Public Sub FirstStartMakesTheDataFolderAndLaterStartsReadItBack()
         UI.Settings()
-        UI.Run(Sub() UI.StartMain())
+        Dim first = StartKBoost()
+        Assert.True(WindowShows("^KBoost - "))
+        first.Kill()
         Assert.True(Directory.Exists(Path.Combine(UI.KBData, "logs")))
         Assert.Equal("", File.ReadAllText(UI.ExceptionFile))
         Dim ini = File.ReadAllText(UI.SettingsIni)

@@ -69,3 +69,54 @@ Module UI
         Return main
     End Function
 End Module
+
+' Processes that a test starts beside the program, as a user's programs run beside it.
+Module Processes
+    Public Function Spawn(program As String, arguments As String) As Process
+        Return Process.Start(New ProcessStartInfo(program, arguments) With {.UseShellExecute = False})
+    End Function
+
+    ' Starts a command line as a user's program: not the test's child, but the namespace's init's.
+    Public Sub Detach(commandLine As String)
+        Spawn("sh", "-c """ & commandLine & " &""").WaitForExit()
+    End Sub
+
+    ' How many processes named name run, half a second on.
+    Public Function Running(name As String) As Integer
+        Threading.Thread.Sleep(500)
+        Return Process.GetProcessesByName(name).Length
+    End Function
+
+    Public Sub Kill(name As String)
+        For Each p In Process.GetProcessesByName(name)
+            p.Kill()
+        Next
+    End Sub
+
+    ' Whether p has ended within the given seconds.
+    Public Function Ends(p As Process, Optional seconds As Integer = 10) As Boolean
+        Return p.WaitForExit(seconds * 1000)
+    End Function
+
+    ' The test's own programs, which a KBoost that the test starts must not end: written to the exception list.
+    Public Const TestTools As String = "mono-sgen" & vbCrLf & "timeout" & vbCrLf & "xdotool"
+
+    ' Starts KBoost.exe as the README does.
+    Public Function StartKBoost(Optional arguments As String = "") As Process
+        Return Spawn("./KBoost", "KBoost.exe " & arguments)
+    End Function
+
+    ' Whether a visible X window whose name matches the pattern shows within 20 seconds.
+    Public Function WindowShows(pattern As String) As Boolean
+        Dim search = Process.Start(New ProcessStartInfo("timeout", "20 xdotool search --sync --onlyvisible --name """ & pattern & """") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Dim window = search.StandardOutput.ReadLine()
+        search.WaitForExit()
+        Threading.Thread.Sleep(500)
+        Return window IsNot Nothing
+    End Function
+
+    ' Presses Enter in the window that has the focus.
+    Public Sub PressEnter()
+        Spawn("xdotool", "key Return").WaitForExit()
+    End Sub
+End Module
