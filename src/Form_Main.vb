@@ -77,6 +77,7 @@ Public Class Form_Main
                 ' The downloaded text is converted to a number for the comparison; non-numeric
                 ' content throws and is ignored by the Catch.
                 If (KBoostVersion < reader.ReadToEnd()) Then Form_Update.ShowDialog()
+                reader.Close()
             Catch ex As Exception
                 'No Interface
             End Try
@@ -108,6 +109,7 @@ Public Class Form_Main
                 Dim wc As New WebClient
                 Dim reader As New StreamReader(wc.OpenRead("http://updates.example/Apps/KBoost/notice_version.txt"))
                 Dim newNoticeVersion As String = reader.ReadToEnd()
+                reader.Close()
                 ' Only a newer notice version is shown; saving it below keeps the same notice from
                 ' appearing again.
                 If Database.LastSeenNotice < newNoticeVersion Then
@@ -155,6 +157,9 @@ Public Class Form_Main
     End Sub
     Private Sub ProTip_BalloonTipClicked(sender As Object, e As EventArgs) Handles ProTip.BalloonTipClicked
         Shell("explorer http://support.example/178", AppWinStyle.NormalFocus)
+    End Sub
+    Private Sub Notice_BalloonTipClicked(sender As Object, e As EventArgs) Handles Notice.BalloonTipClicked
+        Shell("explorer " & NotifyHref, AppWinStyle.NormalFocus)
     End Sub
     'Partial Sub: KILL
     Private Sub Do_Boost()

@@ -36,6 +36,7 @@ Public Class Form_Update
             Dim WebC As New Net.WebClient
             Dim StreamR As New StreamReader(WebC.OpenRead("http://updates.example/Apps/KBoost/update_info.txt"), Encoding.GetEncoding(949))
             TB_UpdateInfo.Text = StreamR.ReadToEnd
+            StreamR.Close()
         Catch ex As Exception
             GotoMain()
         End Try
