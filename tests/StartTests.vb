@@ -2,6 +2,7 @@ Public Class StartTests
     <Fact>
     Public Sub FirstStartMakesTheDataFolderAndLaterStartsReadItBack()
         UI.Settings()
+        UI.Serve()
         Dim first = StartKBoost()
         Assert.True(WindowShows("^KBoost - "))
         first.Kill()

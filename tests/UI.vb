@@ -61,6 +61,30 @@ Module UI
     ' The settings of a start that opens no dialog, shows no tip and looks for nothing online.
     Public ReadOnly Quiet As String() = {"check_update=False", "CheckNotice=False", "LastRunVersion=4.11"}
 
+    ' Serves the given files, name then text, from the update server stand-in's folder, and no others.
+    ' update_info.txt is kept in CP949, as the program reads it.
+    Public Sub Serve(ParamArray nameAndText() As String)
+        Dim folder = "/tmp/kboost-server/Apps/KBoost"
+        If Directory.Exists(folder) Then Directory.Delete(folder, True)
+        Directory.CreateDirectory(folder)
+        For i = 0 To nameAndText.Length - 1 Step 2
+            File.WriteAllText(Path.Combine(folder, nameAndText(i)), nameAndText(i + 1), If(nameAndText(i) = "update_info.txt", Text.Encoding.GetEncoding(949), New Text.UTF8Encoding(False)))
+        Next
+    End Sub
+
+    Public ReadOnly ExplorerLog As String = If(Environment.GetEnvironmentVariable("EXPLORER_LOG"), "/tmp/explorer.log")
+
+    ' What the explorer stand-in is asked to open while steps run, or Nothing.
+    Public Function Opened(steps As Action) As String
+        File.Delete(ExplorerLog)
+        steps()
+        For i = 1 To 50
+            If File.Exists(ExplorerLog) Then Return File.ReadAllText(ExplorerLog).Trim()
+            Threading.Thread.Sleep(100)
+        Next
+        Return Nothing
+    End Function
+
     ' Starts the program's main window as My.Application does.
     Public Function StartMain() As Global.KBoost.Form_Main
         Dim main = Global.KBoost.My.Forms.Form_Main
