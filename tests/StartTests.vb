@@ -4,7 +4,7 @@ Public Class StartTests
         UI.Settings()
         UI.Serve()
         Dim first = StartKBoost()
-        Assert.True(WindowShows("^KBoost - "))
+        Assert.NotNull(WindowShows("^KBoost - "))
         first.Kill()
         Assert.True(Directory.Exists(Path.Combine(UI.KBData, "logs")))
         Assert.Equal("", File.ReadAllText(UI.ExceptionFile))

@@ -35,9 +35,18 @@ Module UI
                     failure = ex
                 End Try
                 answerer.Dispose()
-                For Each f In Application.OpenForms.Cast(Of Form).ToList()
-                    f.Dispose()
+                ' Closed as a user closes them (Form_Main's Closing hides its tray icon), then disposed.
+                For Each f In Application.OpenForms.Cast(Of Form).Where(Function(o) o.GetType.Assembly Is GetType(Global.KBoost.Form_Main).Assembly).ToList()
+                    f.Close()
                 Next
+                With Global.KBoost.My.Forms
+                    .Form_Main = Nothing
+                    .Form_Settings = Nothing
+                    .Form_Manager = Nothing
+                    .Form_Result = Nothing
+                    .Form_Update = Nothing
+                End With
+                Application.DoEvents()
             End Sub)
         ui.SetApartmentState(ApartmentState.STA)
         ui.Start()
@@ -79,8 +88,8 @@ Module UI
         File.Delete(ExplorerLog)
         steps()
         For i = 1 To 50
+            Threading.Thread.Sleep(200)
             If File.Exists(ExplorerLog) Then Return File.ReadAllText(ExplorerLog).Trim()
-            Threading.Thread.Sleep(100)
         Next
         Return Nothing
     End Function
@@ -111,6 +120,11 @@ Module Processes
         Return Process.GetProcessesByName(name).Length
     End Function
 
+    ' Whether every process named name ends within 10 seconds.
+    Public Function Gone(name As String) As Boolean
+        Return Threading.SpinWait.SpinUntil(Function() Process.GetProcessesByName(name).Length = 0, 10000)
+    End Function
+
     Public Sub Kill(name As String)
         For Each p In Process.GetProcessesByName(name)
             p.Kill()
@@ -130,17 +144,17 @@ Module Processes
         Return Spawn("./KBoost", "KBoost.exe " & arguments)
     End Function
 
-    ' Whether a visible X window whose name matches the pattern shows within 20 seconds.
-    Public Function WindowShows(pattern As String) As Boolean
+    ' The visible X window whose name matches the pattern, once it shows; Nothing when none does within 20 seconds.
+    Public Function WindowShows(pattern As String) As String
         Dim search = Process.Start(New ProcessStartInfo("timeout", "20 xdotool search --sync --onlyvisible --name """ & pattern & """") With {.UseShellExecute = False, .RedirectStandardOutput = True})
         Dim window = search.StandardOutput.ReadLine()
         search.WaitForExit()
         Threading.Thread.Sleep(500)
-        Return window IsNot Nothing
+        Return window
     End Function
 
-    ' Presses Enter in the window that has the focus.
-    Public Sub PressEnter()
-        Spawn("xdotool", "key Return").WaitForExit()
+    ' Presses Enter in the window, as a user answers a message box.
+    Public Sub PressEnter(window As String)
+        Spawn("xdotool", "windowfocus " & window & " key Return").WaitForExit()
     End Sub
 End Module
