@@ -1,9 +1,9 @@
 Public Class BoostTests
     <Fact>
     Public Sub DoubleClickEndsAllButTheExceptedAndLogsAndShowsTheResult()
-        UI.Settings(UI.Quiet)
+        UI.Settings(UI.Quiet.Concat({"terminate_service=True"}).ToArray())
         File.WriteAllText(UI.ExceptionFile, "tail" & vbCrLf)
-        Detach("sleep 300 & sleep 301 & tail -f /dev/null")
+        Detach("sleep 300 & sleep 301 & tail -f /dev/null & " & SleepNamed("svchost") & " 300")
         UI.Run(
             Sub()
                 Dim main = UI.StartMain()
@@ -17,7 +17,9 @@ Public Class BoostTests
         Assert.Equal("실행 중인 모든 프로그램이 종료됩니다." & vbCrLf & "그래도 계속하시겠습니까?", UI.Messages.Single())
         Assert.Equal(0, Running("sleep"))
         Assert.Equal(1, Running("tail"))
+        Assert.Equal(1, Running("svchost"))
         Kill("tail")
+        Kill("svchost")
         Dim log = File.ReadAllText(Directory.GetFiles(Path.Combine(UI.KBData, "logs"), "*.log").Single())
         Assert.Matches("^종료된 프로세스 목록 :\r?\nsleep\r?\nsleep\r?\n\r?\n사용가능 RAM 수치 증가량 : -?\d+MB$", log)
         Assert.Contains("last_boost_time=" & Global.KBoost.Database.LastBoost, File.ReadAllText(UI.SettingsIni))

@@ -13,9 +13,7 @@ Public Class ManagerTests
     <Fact>
     Public Sub ListsTheProcessesNotInProclistWithDescriptionAndMemory()
         UI.Settings(UI.Quiet)
-        Directory.CreateDirectory("/tmp/kboost-test")
-        File.Copy("/bin/sleep", "/tmp/kboost-test/explorer", True)
-        Detach("sleep 300 & /tmp/kboost-test/explorer 300")
+        Detach("sleep 300 & " & SleepNamed("explorer") & " 300")
         UI.Run(
             Sub()
                 Dim manager = OpenManager()

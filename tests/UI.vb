@@ -114,6 +114,13 @@ Module Processes
         Spawn("sh", "-c """ & commandLine & " &""").WaitForExit()
     End Sub
 
+    ' A copy of sleep whose processes are named name.
+    Public Function SleepNamed(name As String) As String
+        Directory.CreateDirectory("/tmp/kboost-test")
+        File.Copy("/bin/sleep", "/tmp/kboost-test/" & name, True)
+        Return "/tmp/kboost-test/" & name
+    End Function
+
     ' How many processes named name run, half a second on.
     Public Function Running(name As String) As Integer
         Threading.Thread.Sleep(500)
