@@ -18,8 +18,8 @@ Public Class BoostTests
         Assert.Equal(0, Running("sleep"))
         Assert.Equal(1, Running("tail"))
         Assert.Equal(1, Running("svchost"))
-        Kill("tail")
-        Kill("svchost")
+        Global.KBoost.Module1.kill_Process("tail")
+        Global.KBoost.Module1.kill_Process("svchost")
         Dim log = File.ReadAllText(Directory.GetFiles(Path.Combine(UI.KBData, "logs"), "*.log").Single())
         Assert.Matches("^종료된 프로세스 목록 :\r?\nsleep\r?\nsleep\r?\n\r?\n사용가능 RAM 수치 증가량 : -?\d+MB$", log)
         Assert.Contains("last_boost_time=" & Global.KBoost.Database.LastBoost, File.ReadAllText(UI.SettingsIni))
@@ -37,7 +37,7 @@ Public Class BoostTests
                 Assert.Equal("최근 부스트 : 없음", main.Label_Last_Boost.Text)
             End Sub, MsgBoxResult.No)
         Assert.Equal(1, Running("sleep"))
-        Kill("sleep")
+        Global.KBoost.Module1.kill_Process("sleep")
         Assert.Empty(Directory.GetFiles(Path.Combine(UI.KBData, "logs")))
     End Sub
 

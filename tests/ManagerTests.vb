@@ -25,8 +25,8 @@ Public Class ManagerTests
                 manager.Menu_Refresh.PerformClick()
                 Assert.NotEqual("X (설정에서 변경)", Row(manager, "sleep").SubItems(1).Text)
             End Sub)
-        Kill("sleep")
-        Kill("explorer")
+        Global.KBoost.Module1.kill_Process("sleep")
+        Global.KBoost.Module1.kill_Process("explorer")
     End Sub
 
     <Fact>

@@ -132,12 +132,6 @@ Module Processes
         Return Threading.SpinWait.SpinUntil(Function() Process.GetProcessesByName(name).Length = 0, 10000)
     End Function
 
-    Public Sub Kill(name As String)
-        For Each p In Process.GetProcessesByName(name)
-            p.Kill()
-        Next
-    End Sub
-
     ' Whether p has ended within the given seconds.
     Public Function Ends(p As Process, Optional seconds As Integer = 10) As Boolean
         Return p.WaitForExit(seconds * 1000)
