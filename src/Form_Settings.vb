@@ -48,6 +48,7 @@ Public Class Form_Settings
         CB_SaveLog.Checked = SaveLog
         CB_ShowResult.Checked = ShowResult
         CB_LocationOnStart.SelectedItem = LocationOnStart
+        CB_BoostMode.SelectedItem = BoostMode
         CB_CheckNotice.Checked = CheckNotice
 
         Me.Icon = My.Resources.KBoost
@@ -66,6 +67,7 @@ Public Class Form_Settings
             ShowResult = CB_ShowResult.Checked
             ' An item must be selected here; ToString on Nothing throws.
             LocationOnStart = CB_LocationOnStart.SelectedItem.ToString
+            BoostMode = CB_BoostMode.SelectedItem.ToString
             CheckNotice = CB_CheckNotice.Checked
             saveOption()
             MsgBox("설정을 성공적으로 저장했습니다.", MsgBoxStyle.Information)
@@ -82,7 +84,7 @@ Public Class Form_Settings
     ''' which re-captures the position.
     ''' </summary>
     Private Sub CB_LocationOnStart_SelectionChangeCommitted(sender As Object, e As EventArgs) Handles CB_LocationOnStart.SelectionChangeCommitted, CB_BoostMode.SelectionChangeCommitted
-        If CB_LocationOnStart.SelectedItem = "현재 부스트 창 위치" Then
+        If sender Is CB_LocationOnStart AndAlso CB_LocationOnStart.SelectedItem = "현재 부스트 창 위치" Then
             FormLocationLeft = Form_Main.Left
             FormLocationTop = Form_Main.Top
             ' Written at once, apart from the save on close.
