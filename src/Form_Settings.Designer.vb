@@ -184,6 +184,7 @@ Partial Class Form_Settings
         '
         'CB_LocationOnStart
         '
+        Me.CB_LocationOnStart.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.CB_LocationOnStart.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.CB_LocationOnStart.FormattingEnabled = True
         Me.CB_LocationOnStart.Items.AddRange(New Object() {"시스템 기본", "현재 부스트 창 위치", "화면 정중앙"})

@@ -36,6 +36,9 @@ Public Class SettingsTests
             Sub()
                 Dim settings = OpenSettings()
                 File.Delete(UI.SettingsIni)
+                ' A key typed into the start location box, where it takes typing, leaves none of its places picked.
+                Dim typed As Control = GetType(ComboBox).GetField("textbox_ctrl", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(settings.CB_LocationOnStart)
+                If typed IsNot Nothing Then UI.Raise(typed, "OnKeyPress", New KeyPressEventArgs("a"c))
                 Assert.Equal(UI.Folder.TrimEnd("/"c) & "\KBData\logs", UI.Opened(Sub() UI.Raise(settings.Btn_OpenLogFolder, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(settings.Btn_OpenLogFolder.Links(0)))))
                 UI.Raise(settings.Btn_Close, "OnClick")
                 Assert.True(settings.IsDisposed)
