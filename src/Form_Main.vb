@@ -85,9 +85,10 @@ Public Class Form_Main
         'Instant Killing
         If Environment.GetCommandLineArgs().Count > 1 Then
             If Environment.GetCommandLineArgs()(1) = "-instantkill" Then
-                Do_Boost()
-                MsgBox("부스트가 완료되었습니다.", MsgBoxStyle.Information)
-                If Database.ShowResult Then Form_Result.Show()
+                If Do_Boost() Then
+                    MsgBox("부스트가 완료되었습니다.", MsgBoxStyle.Information)
+                    If Database.ShowResult Then Form_Result.Show()
+                End If
                 Me.Close()
                 ' Leaves Load early, so the tip, notice and start prompt are skipped in instant
                 ' mode.
@@ -98,7 +99,6 @@ Public Class Form_Main
         If Database.LastRunVersion < KBoostVersion Then
             Me.ProTip.Icon = My.Resources.KBoost
             Me.ProTip.ShowBalloonTip(2000)
-            Me.ProTip.Visible = False
             ' Stored so the tip appears once per new version.
             Database.LastRunVersion = KBoostVersion
             Module1.writeIni(Database.SettingsINILocation, "Settings", "LastRunVersion", Database.LastRunVersion.ToString())
@@ -127,8 +127,7 @@ Public Class Form_Main
             End Try
         End If
         'ASK or Kill On Start
-        If Database.KillOnStart AndAlso MsgBox("부스트 하시겠습니까?" & vbCrLf & "아니오를 누르면 메인으로 이동합니다.", MsgBoxStyle.Question + MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
-            Do_Boost()
+        If Database.KillOnStart AndAlso MsgBox("부스트 하시겠습니까?" & vbCrLf & "아니오를 누르면 메인으로 이동합니다.", MsgBoxStyle.Question + MsgBoxStyle.YesNo) = MsgBoxResult.Yes AndAlso Do_Boost() Then
             MsgBox("부스트가 완료되었습니다.", MsgBoxStyle.Information)
             If Database.ShowResult Then Form_Result.Show()
             Me.Close()
@@ -158,17 +157,21 @@ Public Class Form_Main
     Private Sub ProTip_BalloonTipClicked(sender As Object, e As EventArgs) Handles ProTip.BalloonTipClicked
         Shell("explorer http://support.example/178", AppWinStyle.NormalFocus)
     End Sub
+    ' The tip's icon is hidden once its balloon is gone; hiding it sooner takes the balloon with it.
+    Private Sub ProTip_BalloonTipClosed(sender As Object, e As EventArgs) Handles ProTip.BalloonTipClosed, ProTip.BalloonTipClicked
+        Me.ProTip.Visible = False
+    End Sub
     Private Sub Notice_BalloonTipClicked(sender As Object, e As EventArgs) Handles Notice.BalloonTipClicked
         Shell("explorer " & NotifyHref, AppWinStyle.NormalFocus)
     End Sub
-    'Partial Sub: KILL
-    Private Sub Do_Boost()
+    'Partial Sub: KILL. False when the user declines.
+    Private Function Do_Boost() As Boolean
         'Aborts
         If Database.AskBeforeKill AndAlso MsgBox("실행 중인 모든 프로그램이 종료됩니다." & vbCrLf & "그래도 계속하시겠습니까?", MsgBoxStyle.Exclamation + MsgBoxStyle.YesNo) = MsgBoxResult.No Then
             ' Restores the idle look when the user declines.
             Me.BackColor = Color.FromArgb(192, 57, 43)
             Me.BackgroundImage = My.Resources.Unboosted
-            Return
+            Return False
         End If
         'Process Window
         Me.BackColor = Color.FromArgb(230, 126, 34)
@@ -261,7 +264,8 @@ Public Class Form_Main
         Database.LastBoost = Now
         Label_Last_Boost.Text = "최근 부스트 : " & Database.LastBoost
         writeIni(Database.SettingsINILocation, "Settings", "last_boost_time", Database.LastBoost.ToString())
-    End Sub
+        Return True
+    End Function
     'Sub for Stopping Services
     Private Sub StopService(servicename As String)
         Try
