@@ -70,7 +70,11 @@ Public Class Form_Manager
 
     End Sub
 
+    ' Counts the fills, so that a fill learns when a refresh has started another during its DoEvents.
+    Dim ListingRound As Integer
     Private Sub ProcessView()
+        ListingRound += 1
+        Dim round As Integer = ListingRound
         Me.lvView.Items.Clear()
 
         Dim except As New List(Of String)
@@ -100,6 +104,8 @@ Public Class Form_Manager
 
                 ' Lets the window repaint and take input while the list fills item by item.
                 Application.DoEvents()
+                ' A refresh meanwhile has cleared and filled the list anew; this fill stops.
+                If round <> ListingRound Then Exit For
             End If
         Next
     End Sub
