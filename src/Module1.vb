@@ -25,9 +25,13 @@ Module Module1
             i = Process.GetProcessesByName(Processname)
 
             For ix = 0 To i.Length - 1
-                i(ix).Kill()
-                ' Kill only starts the end; waiting for it lets the processes and free memory read next see it gone.
-                Threading.SpinWait.SpinUntil(Function() i(ix).HasExited, 1000)
+                ' One process that cannot be ended (denied, or already gone) leaves the others to be ended.
+                Try
+                    i(ix).Kill()
+                    ' Kill only starts the end; waiting for it lets the processes and free memory read next see it gone.
+                    Threading.SpinWait.SpinUntil(Function() i(ix).HasExited, 1000)
+                Catch ex As Exception
+                End Try
             Next
         Catch ex As Exception
 
