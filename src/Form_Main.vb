@@ -24,13 +24,13 @@ Public Class Form_Main
     End Sub
     Private Sub Form_MouseMove(sender As Object, e As MouseEventArgs) Handles MyBase.MouseMove
         If IsFormBeingDragged Then
-            Dim MarigoldPoint As New Point
+            Dim NewPoint As New Point
             ' Moves the form by the cursor's offset from where it was pressed, so the grabbed
             ' point stays under the cursor.
-            MarigoldPoint.X = Me.Location.X + (e.X - MouseDownX)
-            MarigoldPoint.Y = Me.Location.Y + (e.Y - MouseDownY)
-            Me.Location = MarigoldPoint
-            MarigoldPoint = Nothing
+            NewPoint.X = Me.Location.X + (e.X - MouseDownX)
+            NewPoint.Y = Me.Location.Y + (e.Y - MouseDownY)
+            Me.Location = NewPoint
+            NewPoint = Nothing
         End If
     End Sub
     'About Double Click Action

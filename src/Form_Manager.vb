@@ -38,12 +38,12 @@ Public Class Form_Manager
     End Sub
 
     Dim originalFormHeight As Integer
-    Dim originalLIstViewHeight As Integer
+    Dim originalListViewHeight As Integer
     Private Sub Form_Manager_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' Both heights are kept for SizeDragger, as the minimum form height and the fixed gap
         ' around the list.
         originalFormHeight = Me.Height
-        originalLIstViewHeight = lvView.Height
+        originalListViewHeight = lvView.Height
 
         Me.Icon = My.Resources.KBoost
     End Sub
@@ -61,7 +61,7 @@ Public Class Form_Manager
                 Me.Size = New Size(Size.Width, MousePosition.Y - Me.Location.Y)
                 ' The list keeps the gap it had at load below it: with the designer sizes, 240 -
                 ' 183 = 57, so a form dragged to 300 gives a list of 243.
-                lvView.Size = New Size(lvView.Size.Width, Me.Height - (originalFormHeight - originalLIstViewHeight))
+                lvView.Size = New Size(lvView.Size.Width, Me.Height - (originalFormHeight - originalListViewHeight))
 
             End If
 
