@@ -20,16 +20,16 @@ Module Module1
     Public Sub kill_Process(Processname As String)
         Try
             ' Kill the process.
-            Dim i() As Process
-            Dim ix As Integer
-            i = Process.GetProcessesByName(Processname)
+            Dim processes() As Process
+            Dim i As Integer
+            processes = Process.GetProcessesByName(Processname)
 
-            For ix = 0 To i.Length - 1
+            For i = 0 To processes.Length - 1
                 ' One process that cannot be ended (denied, or already gone) leaves the others to be ended.
                 Try
-                    i(ix).Kill()
+                    processes(i).Kill()
                     ' Kill only starts the end; waiting for it lets the processes and free memory read next see it gone.
-                    Threading.SpinWait.SpinUntil(Function() i(ix).HasExited, 1000)
+                    Threading.SpinWait.SpinUntil(Function() processes(i).HasExited, 1000)
                 Catch ex As Exception
                 End Try
             Next
@@ -52,7 +52,6 @@ Module Module1
     End Function
 
     Public Sub loadOption()
-        Dim SettingsINI = Application.StartupPath & "\KBData\settings.ini"
         AskBeforeKill = Boolean.Parse(ReadIni(SettingsINILocation, "Settings", "ask_before_kill", True))
         ShowResult = Boolean.Parse(ReadIni(SettingsINILocation, "Settings", "show_result", True))
         SaveLog = Boolean.Parse(ReadIni(SettingsINILocation, "Settings", "show_log", True))
