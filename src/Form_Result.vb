@@ -44,8 +44,7 @@ Public Class Form_Result
             ' The quotes keep a path with spaces as one argument to explorer.
             Shell("explorer """ + logLocation + """", AppWinStyle.NormalFocus)
         Else
-            ' 48 shows the exclamation icon.
-            MsgBox("로그를 찾을 수 없습니다." + vbNewLine + "이 기능을 사용하려면 로그를 사용해야 합니다.", 48)
+            MsgBox("로그를 찾을 수 없습니다." + vbNewLine + "이 기능을 사용하려면 로그를 사용해야 합니다.", MsgBoxStyle.Exclamation)
         End If
     End Sub
 
