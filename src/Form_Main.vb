@@ -115,9 +115,9 @@ Public Class Form_Main
                 If Database.LastSeenNotice < newNoticeVersion Then
                     My.Computer.Network.DownloadFile("http://updates.example/Apps/KBoost/notice.txt", Application.StartupPath & "\KBData\notice.txt", "", "", False, 100, True)
                     Dim d() As String = My.Computer.FileSystem.ReadAllText(Application.StartupPath & "\KBData\notice.txt", System.Text.Encoding.UTF8).Split(vbCrLf.ToCharArray, StringSplitOptions.RemoveEmptyEntries)
-                    Me.Notice.BalloonTipTitle = d(0).ToString()
-                    Me.Notice.BalloonTipText = d(2).ToString()
-                    Me.NotifyHref = d(1).ToString()
+                    Me.Notice.BalloonTipTitle = d(0)
+                    Me.Notice.BalloonTipText = d(2)
+                    Me.NotifyHref = d(1)
                     Database.LastSeenNotice = newNoticeVersion
                     Module1.writeIni(Database.SettingsINILocation, "Settings", "LastSeenNotice", Database.LastSeenNotice.ToString())
                     Me.Notice.ShowBalloonTip(2000)
@@ -221,10 +221,9 @@ Public Class Form_Main
         'Save Log and Show Result
         If Database.SaveLog Or Database.ShowResult Then
             Dim renewram As Integer = Int(My.Computer.Info.AvailablePhysicalMemory / 1024 / 1024)
-            Dim nowTime = Now
             ' No colons, so it is valid in a file name. Two boosts in the same second write the
             ' same log name, and the second overwrites the first.
-            Dim nowText As String = nowTime.ToString("yyyy-MM-dd-HH-mm-ss")
+            Dim nowText As String = Now.ToString("yyyy-MM-dd-HH-mm-ss")
             Dim renewprocesslist As New List(Of String)
             Dim killedprocesslist As New List(Of String)
             processlist = Module1.GetProcesses()
@@ -250,7 +249,7 @@ Public Class Form_Main
             'Show Result
             If Database.ShowResult Then
                 Form_Result.Label_ProcCount.Text = killedprocesslist.Count.ToString() & "개"
-                Form_Result.Label_MB.Text = Int(renewram - freeram).ToString() & "MB"
+                Form_Result.Label_MB.Text = (renewram - freeram).ToString() & "MB"
                 Form_Result.logLocation = Application.StartupPath & "\KBData\logs\" & nowText & ".log"
                 Form_Result.Show()
             End If

@@ -98,7 +98,7 @@ Public Class Form_Manager
                     FileDesc = "X (설정에서 변경)"
                 End If
                 ' Bytes to MB, rounded to two places: 1,572,864 bytes gives "1.5MB".
-                Dim lvt As String() = {p.ProcessName.ToString, FileDesc, Math.Round(((p.WorkingSet64 / 1024) / 1024), 2).ToString & "MB"}
+                Dim lvt As String() = {p.ProcessName, FileDesc, Math.Round(((p.WorkingSet64 / 1024) / 1024), 2).ToString & "MB"}
                 Dim itm As New ListViewItem(lvt)
                 lvView.Items.Add(itm)
 
@@ -117,7 +117,7 @@ Public Class Form_Manager
     Private Sub Btn_Search_Click(sender As Object, e As EventArgs) Handles Btn_Search.Click
         Try
             ' SelectedItems(0) throws when nothing is selected, which leads to the message below.
-            Dim processNameLV As String = lvView.SelectedItems(0).SubItems(0).Text.ToString
+            Dim processNameLV As String = lvView.SelectedItems(0).SubItems(0).Text
             Process.Start("http://www.google.co.kr/search?q=" & Uri.EscapeDataString(processNameLV & ".exe"))
 
         Catch
@@ -127,7 +127,7 @@ Public Class Form_Manager
 
     Private Sub Btn_Kill_Click(sender As Object, e As EventArgs) Handles Btn_Kill.Click
         Try
-            Module1.kill_Process(lvView.SelectedItems(0).SubItems(0).Text.ToString)
+            Module1.kill_Process(lvView.SelectedItems(0).SubItems(0).Text)
             MsgBox("선택한 프로세스를 종료했습니다.", MsgBoxStyle.Information)
             ProcessView()
         Catch ex As Exception
@@ -139,7 +139,7 @@ Public Class Form_Manager
         Try
             ' The leading newline puts the name on its own line even when the file does not end
             ' with one.
-            My.Computer.FileSystem.WriteAllText(Database.ExceptionTXTLocation, vbNewLine & lvView.SelectedItems(0).SubItems(0).Text.ToString, True)
+            My.Computer.FileSystem.WriteAllText(Database.ExceptionTXTLocation, vbNewLine & lvView.SelectedItems(0).SubItems(0).Text, True)
             MsgBox("선택한 프로세스를 추가했습니다.", MsgBoxStyle.Information)
         Catch ex As Exception
             ' An ArgumentOutOfRangeException here means no item was selected; anything else is
@@ -166,7 +166,7 @@ Public Class Form_Manager
 
     Private Sub Menu_KillSelectedProc_Click(sender As Object, e As EventArgs) Handles Menu_KillSelectedProc.Click
         Try
-            kill_Process(lvView.SelectedItems(0).SubItems(0).Text.ToString)
+            kill_Process(lvView.SelectedItems(0).SubItems(0).Text)
             MsgBox("선택한 프로세스를 종료했습니다.", MsgBoxStyle.Information)
             ProcessView()
         Catch ex As Exception
@@ -176,7 +176,7 @@ Public Class Form_Manager
 
     Private Sub Menu_Search_Click(sender As Object, e As EventArgs) Handles Menu_Search.Click
         Try
-            Dim processNameLV As String = lvView.SelectedItems(0).SubItems(0).Text.ToString
+            Dim processNameLV As String = lvView.SelectedItems(0).SubItems(0).Text
             Process.Start("http://www.google.co.kr/search?q=" & Uri.EscapeDataString(processNameLV & ".exe"))
 
         Catch
@@ -186,7 +186,7 @@ Public Class Form_Manager
 
     Private Sub Menu_AddException_Click(sender As Object, e As EventArgs) Handles Menu_AddException.Click
         Try
-            My.Computer.FileSystem.WriteAllText(Database.ExceptionTXTLocation, vbNewLine & lvView.SelectedItems(0).SubItems(0).Text.ToString, True)
+            My.Computer.FileSystem.WriteAllText(Database.ExceptionTXTLocation, vbNewLine & lvView.SelectedItems(0).SubItems(0).Text, True)
             MsgBox("선택한 프로세스를 추가했습니다.", MsgBoxStyle.Information)
         Catch ex As Exception
             If ex.GetType.ToString = "System.ArgumentOutOfRangeException" Then
